@@ -1,0 +1,124 @@
+Public Class FormSecClock
+
+    Private Sub FormSecClock_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        Dim ReadStatus As Boolean
+        Dim ReadData(8) As Integer
+
+        ' Labels and title are reassigned from strTxt every 300 ms while the window is open.
+        TimerSetClock.Interval = 300
+        TimerSetClock.Enabled = True
+
+        ' Reads 8 registers starting at 513 into ReadData; indexes 3 and 7 are not used below.
+        ReadStatus = FormMain.ModbusRead2(SelectedPump, 513, 513, 8, ReadData)
+
+
+        If ReadStatus = True Then
+            CurrentPumpData(SelectedPump).Hour = ReadData(0)
+            CurrentPumpData(SelectedPump).Minute = ReadData(1)
+            CurrentPumpData(SelectedPump).Second = ReadData(2)
+
+            CurrentPumpData(SelectedPump).Year = ReadData(4)
+            CurrentPumpData(SelectedPump).Month = ReadData(5)
+            CurrentPumpData(SelectedPump).Day = ReadData(6)
+
+
+            ' Setting Value outside a control's Minimum..Maximum throws, so the catch skips that
+            ' control and every later one, leaving their earlier values, while CurrentPumpData
+            ' above is already updated.
+            Try
+                NumHour.Value = CDec(ReadData(0))
+                NumMinute.Value = CDec(ReadData(1))
+                NumSecond.Value = CDec(ReadData(2))
+                NumYear.Value = CDec(ReadData(4))
+                NumMonth.Value = CDec(ReadData(5))
+                NumDay.Value = CDec(ReadData(6))
+            Catch ex As Exception
+            End Try
+
+        End If
+
+    End Sub
+
+    Private Sub BtnSetClock_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnSetClock.Click
+        Dim Temp As Short
+
+        ' The control ranges, with year at most 2050, keep every value within Short.
+        Temp = Convert.ToInt16(NumHour.Value)
+        FormMain.MbusWriteWord2(SelectedPump, 1831, Temp)
+
+        Temp = Convert.ToInt16(NumMinute.Value)
+        FormMain.MbusWriteWord2(SelectedPump, 1832, Temp)
+
+        Temp = Convert.ToInt16(NumSecond.Value)
+        FormMain.MbusWriteWord2(SelectedPump, 1833, Temp)
+
+        Temp = Convert.ToInt16(NumYear.Value)
+        FormMain.MbusWriteWord2(SelectedPump, 1834, Temp)
+
+        Temp = Convert.ToInt16(NumMonth.Value)
+        FormMain.MbusWriteWord2(SelectedPump, 1835, Temp)
+
+        Temp = Convert.ToInt16(NumDay.Value)
+        FormMain.MbusWriteWord2(SelectedPump, 1836, Temp)
+
+        ' Kept after the six field writes to 1831 to 1836.
+        FormMain.MbusWriteWord2(SelectedPump, 1826, 1)
+
+        ' Hide keeps this instance, and Load does not run again when the same instance is shown
+        ' again, so the pump clock is not re-read.
+        Me.Hide()
+    End Sub
+
+    Private Sub btnSynClock_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSynClock.Click
+        Dim Temp As Short
+
+        strDateTime = Now()
+
+        ' The PC's local time goes into the controls first, so the writes below send what is
+        ' shown.
+        NumHour.Value = CDec(strDateTime.Hour)
+        NumMinute.Value = CDec(strDateTime.Minute)
+        NumSecond.Value = CDec(strDateTime.Second)
+        NumYear.Value = CDec(strDateTime.Year)
+        NumMonth.Value = CDec(strDateTime.Month)
+        NumDay.Value = CDec(strDateTime.Day)
+
+        Temp = Convert.ToInt16(NumHour.Value)
+        FormMain.MbusWriteWord2(SelectedPump, 1831, Temp)
+
+        Temp = Convert.ToInt16(NumMinute.Value)
+        FormMain.MbusWriteWord2(SelectedPump, 1832, Temp)
+
+        Temp = Convert.ToInt16(NumSecond.Value)
+        FormMain.MbusWriteWord2(SelectedPump, 1833, Temp)
+
+        Temp = Convert.ToInt16(NumYear.Value)
+        FormMain.MbusWriteWord2(SelectedPump, 1834, Temp)
+
+        Temp = Convert.ToInt16(NumMonth.Value)
+        FormMain.MbusWriteWord2(SelectedPump, 1835, Temp)
+
+        Temp = Convert.ToInt16(NumDay.Value)
+        FormMain.MbusWriteWord2(SelectedPump, 1836, Temp)
+
+        FormMain.MbusWriteWord2(SelectedPump, 1826, 1)
+
+
+        Me.Hide()
+    End Sub
+
+    Private Sub TimerSetClock_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TimerSetClock.Tick
+
+        LblHour.Text = strTxt.Hour
+        LblMinutes.Text = strTxt.Minute
+        LblSecond.Text = strTxt.Second
+        LblYear.Text = strTxt.Year
+        LblMonth.Text = strTxt.Month
+        LblDay.Text = strTxt.Day
+        BtnSetClock.Text = strTxt.SetClkbtn
+        btnSynClock.Text = strTxt.SyncClkBtn
+        Me.Text = CurrentPumpData(SelectedPump).PumpName & "   IP " & CurrentPumpData(SelectedPump).IPaddress
+
+    End Sub
+
+End Class
