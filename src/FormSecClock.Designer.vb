@@ -51,7 +51,7 @@ Partial Class FormSecClock
         Me.NumHour.Font = New System.Drawing.Font("Arial Unicode MS", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.NumHour.Location = New System.Drawing.Point(141, 39)
         Me.NumHour.Maximum = New Decimal(New Integer() {24, 0, 0, 0})
-        Me.NumHour.Minimum = New Decimal(New Integer() {1, 0, 0, 0})
+        Me.NumHour.Minimum = New Decimal(New Integer() {0, 0, 0, 0})
         Me.NumHour.Name = "NumHour"
         Me.NumHour.Size = New System.Drawing.Size(124, 24)
         Me.NumHour.TabIndex = 0
