@@ -7,7 +7,7 @@ Public Class StartTests
     <Fact>
     Sub Loading_the_main_window_shows_the_language_texts_and_the_pump_list()
         UI.Run(Sub()
-                   Dim main = Global.CalraVan.My.MyProject.Forms.FormMain
+                   Dim main = Pumps.Main
                    main.Show()
                    Assert.Equal("Pump Status", main.Text)
                    Assert.Equal("English", strTxt.English)
@@ -20,7 +20,7 @@ Public Class StartTests
     <Fact>
     Sub Without_a_pump_list_the_default_list_is_written_and_read_back()
         UI.Run(Sub()
-                   Dim main = Global.CalraVan.My.MyProject.Forms.FormMain
+                   Dim main = Pumps.Main
                    Dim list = Path.Combine(Folder, "EFlow.txt")
                    Dim saved = CType(CurrentPumpData.Clone(), PumpData())
                    File.Move(list, list & ".keep")
@@ -43,23 +43,27 @@ Public Class StartTests
     End Sub
 
     <Fact>
-    Sub The_language_choice_is_kept_in_the_config_file()
+    Sub The_language_chosen_on_the_configuration_screen_is_shown_and_kept()
         UI.Run(Sub()
-                   Dim main = Global.CalraVan.My.MyProject.Forms.FormMain
+                   Pumps.Main.Show()
+                   Dim config = Pumps.Forms.FormConfig
+                   config.Show()
                    Try
-                       SelectedLanguage = 3
-                       main.WriteConfigFile()
+                       config.boxLanguage.SelectedIndex = 1
+                       CallPrivate(config, "boxLanguage_SelectionChangeCommitted", config.boxLanguage, EventArgs.Empty)
+                       Assert.Equal("État des pompes", strTxt.Main)
                        SelectedLanguage = 0
-                       CallPrivate(main, "ReadConfigFile")
-                       Assert.Equal(3, SelectedLanguage)
+                       CallPrivate(Pumps.Main, "ReadConfigFile")
+                       Assert.Equal(2, SelectedLanguage)
                    Finally
-                       SelectedLanguage = 1
-                       main.WriteConfigFile()
+                       config.boxLanguage.SelectedIndex = 0
+                       CallPrivate(config, "boxLanguage_SelectionChangeCommitted", config.boxLanguage, EventArgs.Empty)
                    End Try
+                   Assert.Equal("Pump Status", strTxt.Main)
                End Sub)
     End Sub
 
-    Shared Sub CallPrivate(target As Object, name As String)
-        target.GetType().GetMethod(name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(target, Nothing)
+    Shared Sub CallPrivate(target As Object, name As String, ParamArray args As Object())
+        target.GetType().GetMethod(name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(target, args)
     End Sub
 End Class
