@@ -14,6 +14,22 @@ Public Class PumpTests
     End Sub
 
     <Fact>
+    Sub Scanning_an_address_that_refuses_the_connection_reports_it()
+        UI.Run(Sub()
+                   Pumps.Connect()
+                   Dim saved = CurrentPumpData(1).IPaddress
+                   CurrentPumpData(1).IPaddress = "127.0.0.250"
+                   Try
+                       Dim texts = UI.MessageBoxes(Sub() Main.dataGridView1_CellClick(Main.DataGridView1, New DataGridViewCellEventArgs(7, 1)))
+                       Assert.Equal({"IP Address Conflict1", "Connection to 127.0.0.250 failed"}, texts)
+                       Assert.False(CurrentPumpData(1).PumpOnline)
+                   Finally
+                       CurrentPumpData(1).IPaddress = saved
+                   End Try
+               End Sub)
+    End Sub
+
+    <Fact>
     Sub Start_and_stop_on_the_control_screen_run_the_pump()
         UI.Run(Sub()
                    Dim control = Pumps.OpenControl()
