@@ -21,9 +21,16 @@ Public Class TestScreenTests
         Return screen
     End Function
 
-    ''' <summary>Puts the program back as it was before the test screen took over.</summary>
+    ''' <summary>
+    ''' Puts the program back as it was before the test screen took over: the screens whose timers
+    ''' it stopped are made anew.
+    ''' </summary>
     Shared Sub CloseTestScreen()
         Pumps.Forms.FormTest = Nothing
+        Pumps.Forms.FormControl = Nothing
+        Pumps.Forms.FormConfig = Nothing
+        Pumps.Forms.FormAlarms = Nothing
+        Pumps.Forms.FormSecClock = Nothing
         MaxPumps = 59
         Assert.False(Pumps.Main.IsDisposed)
         Pumps.Main.Show()
