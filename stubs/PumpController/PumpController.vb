@@ -116,8 +116,10 @@ Public Class Pump
                     pdu = New Byte(1 + 2 * value) {}
                     pdu(0) = 3
                     pdu(1) = CByte(2 * value)
+                    ' One reading of the clock serves the whole block, so its words agree.
+                    Dim time = Clock()
                     For k = 0 To value - 1
-                        Dim word = Read(first + k)
+                        Dim word = Read(first + k, time)
                         pdu(2 + 2 * k) = CByte(word \ 256)
                         pdu(3 + 2 * k) = CByte(word Mod 256)
                     Next
@@ -140,15 +142,15 @@ Public Class Pump
         Return Date.Now + ClockOffset
     End Function
 
-    Private Function Read(ByVal register As Integer) As Integer
+    Private Function Read(ByVal register As Integer, ByVal time As Date) As Integer
         Dim running As Boolean = Regs(1821) = 1
         Select Case register
-            Case 513 : Return Clock().Hour
-            Case 514 : Return Clock().Minute
-            Case 515 : Return Clock().Second
-            Case 517 : Return Clock().Year
-            Case 518 : Return Clock().Month
-            Case 519 : Return Clock().Day
+            Case 513 : Return time.Hour
+            Case 514 : Return time.Minute
+            Case 515 : Return time.Second
+            Case 517 : Return time.Year
+            Case 518 : Return time.Month
+            Case 519 : Return time.Day
             Case 516, 520 : Return 0
             Case 1909 : Return If(running, 1, 0)
             Case 1911 : Return If(running, Regs(1815) * 10, 0)   ' flow in hundredths
