@@ -206,14 +206,15 @@ Public Class FormConfig
             End Select
         End If
 
-        ' Maximum is set before Value, and the stored values are clamped against the raw tenths
+        ' Maximum is raised before Value, and the stored values are clamped against the raw tenths
         ' limits before dividing, because NumericUpDown throws when Value is assigned above
-        ' Maximum.
-        NumericUpDownSleepSetpt.Maximum = TempMaxSpeed / 10
-        NumericUpDownRunSetpt.Maximum = TempMaxSpeed / 10
-        NumericUpDownMaxPress.Maximum = TempMaxPress / 10
-        NumericUpDownMinPress.Maximum = TempMaxPress / 10
-        NumericUpDownPressSetpt.Maximum = TempMaxPress / 10
+        ' Maximum. A lower Maximum is set only after the new Values: lowering it first would clamp
+        ' the Value still shown for the previous pump or units and write that limit to this pump.
+        NumericUpDownSleepSetpt.Maximum = Math.Max(NumericUpDownSleepSetpt.Value, TempMaxSpeed / 10)
+        NumericUpDownRunSetpt.Maximum = Math.Max(NumericUpDownRunSetpt.Value, TempMaxSpeed / 10)
+        NumericUpDownMaxPress.Maximum = Math.Max(NumericUpDownMaxPress.Value, TempMaxPress / 10)
+        NumericUpDownMinPress.Maximum = Math.Max(NumericUpDownMinPress.Value, TempMaxPress / 10)
+        NumericUpDownPressSetpt.Maximum = Math.Max(NumericUpDownPressSetpt.Value, TempMaxPress / 10)
         'Check if read setpoints are out of range
         If CurrentPumpData(SelectedPump).SleepSetpt > TempMaxSpeed Then
             CurrentPumpData(SelectedPump).SleepSetpt = TempMaxSpeed
@@ -238,6 +239,11 @@ Public Class FormConfig
         NumericUpDownMaxPress.Value = CurrentPumpData(SelectedPump).MaxPressLim / 10
         NumericUpDownMinPress.Value = CurrentPumpData(SelectedPump).MinPressLim / 10
         NumericUpDownPressSetpt.Value = CurrentPumpData(SelectedPump).PressSetpt / 10
+        NumericUpDownSleepSetpt.Maximum = TempMaxSpeed / 10
+        NumericUpDownRunSetpt.Maximum = TempMaxSpeed / 10
+        NumericUpDownMaxPress.Maximum = TempMaxPress / 10
+        NumericUpDownMinPress.Maximum = TempMaxPress / 10
+        NumericUpDownPressSetpt.Maximum = TempMaxPress / 10
         NumCalHpsi.Value = CurrentPumpData(SelectedPump).CalPhigh
         NumCalLpsi.Value = CurrentPumpData(SelectedPump).CalPlow
         ' mA calibration is in tenths, e.g. register 40 shows 4.0 mA; psi calibration is in whole
@@ -443,26 +449,27 @@ Public Class FormConfig
 
     ''' <summary>
     ''' Same 15-tick cadence as UpdateComboBoxes. Assigning Value here does raise ValueChanged, so a
-    ''' value that changed on the controller is written back to the same register.
+    ''' value that changed on the controller is written back to the same register. A value above the
+    ''' field's Maximum, as after a units, model or pump change, waits for ReloadConfigForm to set it.
     ''' </summary>
     Private Sub UpdateNumericFields()
         'Update Numeric fields once
         Static UpdateNumericCounter As Integer = 0
         If UpdateNumericCounter = 15 Then
             UpdateNumericCounter = 0
-            If NumericUpDownSleepSetpt.Value <> CurrentPumpData(SelectedPump).SleepSetpt / 10 Then
+            If NumericUpDownSleepSetpt.Value <> CurrentPumpData(SelectedPump).SleepSetpt / 10 And CurrentPumpData(SelectedPump).SleepSetpt / 10 <= NumericUpDownSleepSetpt.Maximum Then
                 NumericUpDownSleepSetpt.Value = CurrentPumpData(SelectedPump).SleepSetpt / 10
             End If
-            If NumericUpDownRunSetpt.Value <> CurrentPumpData(SelectedPump).RunSetpt / 10 Then
+            If NumericUpDownRunSetpt.Value <> CurrentPumpData(SelectedPump).RunSetpt / 10 And CurrentPumpData(SelectedPump).RunSetpt / 10 <= NumericUpDownRunSetpt.Maximum Then
                 NumericUpDownRunSetpt.Value = CurrentPumpData(SelectedPump).RunSetpt / 10
             End If
-            If NumericUpDownMaxPress.Value <> CurrentPumpData(SelectedPump).MaxPressLim / 10 Then
+            If NumericUpDownMaxPress.Value <> CurrentPumpData(SelectedPump).MaxPressLim / 10 And CurrentPumpData(SelectedPump).MaxPressLim / 10 <= NumericUpDownMaxPress.Maximum Then
                 NumericUpDownMaxPress.Value = CurrentPumpData(SelectedPump).MaxPressLim / 10
             End If
-            If NumericUpDownMinPress.Value <> CurrentPumpData(SelectedPump).MinPressLim / 10 Then
+            If NumericUpDownMinPress.Value <> CurrentPumpData(SelectedPump).MinPressLim / 10 And CurrentPumpData(SelectedPump).MinPressLim / 10 <= NumericUpDownMinPress.Maximum Then
                 NumericUpDownMinPress.Value = CurrentPumpData(SelectedPump).MinPressLim / 10
             End If
-            If NumericUpDownPressSetpt.Value <> CurrentPumpData(SelectedPump).PressSetpt / 10 Then
+            If NumericUpDownPressSetpt.Value <> CurrentPumpData(SelectedPump).PressSetpt / 10 And CurrentPumpData(SelectedPump).PressSetpt / 10 <= NumericUpDownPressSetpt.Maximum Then
                 NumericUpDownPressSetpt.Value = CurrentPumpData(SelectedPump).PressSetpt / 10
             End If
             If NumCalHpsi.Value <> CurrentPumpData(SelectedPump).CalPhigh Then

@@ -85,6 +85,32 @@ Public Class PumpTests
                    Pumps.Poll()
                    Assert.Equal(75, CurrentPumpData(0).RunSetpt)
                    Assert.Equal(0, CurrentPumpData(0).BatchTotal)
+                   ' Pump 2 is metric: 30.0 l/min and 20.0 bar, within its limits (36.7 and 29.3).
+                   Main.RefreshIPsingle(2)
+                   Main.MbusWriteWord2(2, 1802, 1)
+                   Main.MbusWriteWord2(2, 1815, 300)
+                   Main.MbusWriteWord2(2, 1817, 200)
+                   Assert.True(Main.UpdatePumpStructure(2))
+                   Try
+                       ' From pump 0's 100 psi to pump 2: the reload keeps its 20.0 bar.
+                       Assert.Equal(100D, config.NumericUpDownPressSetpt.Value)
+                       SelectedPump = 2
+                       config.ReloadConfigForm()
+                       Assert.Equal(20D, config.NumericUpDownPressSetpt.Value)
+                       ' Back on pump 0 (at most 9.7 gpm), the refresh meets pump 2's 30.0 l/min.
+                       SelectedPump = 0
+                       config.ReloadConfigForm()
+                       SelectedPump = 2
+                       For tick = 1 To 16
+                           StartTests.CallPrivate(config, "UpdateNumericFields")
+                       Next
+                       Assert.True(Main.UpdatePumpStructure(2))
+                       Assert.Equal(200, CurrentPumpData(2).PressSetpt)
+                       Assert.Equal(300, CurrentPumpData(2).RunSetpt)
+                   Finally
+                       SelectedPump = 0
+                       config.ReloadConfigForm()
+                   End Try
                End Sub)
     End Sub
 
