@@ -1,10 +1,10 @@
 Public Class FormNwkConfig
     Private Sub FormNwkConfig_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
-        ' The window hides for an offline pump, but the labels are still filled from its stored
-        ' data.
+        ' The window closes for an offline pump, as the control screen closes it when its pump goes
+        ' offline; Hide here would not keep it from being shown after Load.
         If CurrentPumpData(SelectedPump).PumpOnline <> True Then
-            Me.Hide()
+            Me.Close()
         End If
         lblIPaddress.Text = CurrentPumpData(SelectedPump).IPaddress
         lblDeviceID.Text = CurrentPumpData(SelectedPump).Node
@@ -40,7 +40,9 @@ Public Class FormNwkConfig
         End If
 
         url = "http://" & CurrentPumpData(SelectedPump).IPaddress & ":9080/HOSTLINK/IW" & idstr & "*"
-        ' The request is synchronous, so the window waits for the module's reply.
+        ' The request is synchronous, so the window waits for the module's reply. A module that
+        ' does not answer ends the click, as a reply other than IW* does.
+        On Error GoTo NoReply
         moo.Open("GET", url, False)
         moo.Send()
         tmp = moo.responseText
@@ -51,6 +53,7 @@ Public Class FormNwkConfig
             MsgBox("Set Device ID Successful, ACS module must be power cycled to take effect.")
         End If
 
+NoReply:
     End Sub
 
     Private Sub setIP_Click(sender As Object, e As EventArgs) Handles setIP.Click
@@ -82,47 +85,58 @@ Public Class FormNwkConfig
 
 
         url = "http://" & CurrentPumpData(SelectedPump).IPaddress & ":9080/HOSTLINK/WVD033F00C0*"
+        ' A module that does not answer, or a reply other than WVD*, ends the click before the
+        ' next write.
+        On Error GoTo NoReply
         moo.Open("GET", url, False)
         moo.Send()
         tmp = moo.responseText
+        If tmp <> "WVD*" Then Exit Sub
 
         url = "http://" & CurrentPumpData(SelectedPump).IPaddress & ":9080/HOSTLINK/WVD034000A8*"
         moo.Open("GET", url, False)
         moo.Send()
         tmp = moo.responseText
+        If tmp <> "WVD*" Then Exit Sub
 
         url = "http://" & CurrentPumpData(SelectedPump).IPaddress & ":9080/HOSTLINK/WVD03410001*"
         moo.Open("GET", url, False)
         moo.Send()
         tmp = moo.responseText
+        If tmp <> "WVD*" Then Exit Sub
 
 
         url = "http://" & CurrentPumpData(SelectedPump).IPaddress & ":9080/HOSTLINK/WVD0342" + idstr + "*"
         moo.Open("GET", url, False)
         moo.Send()
         tmp = moo.responseText
+        If tmp <> "WVD*" Then Exit Sub
 
         url = "http://" & CurrentPumpData(SelectedPump).IPaddress & ":9080/HOSTLINK/WVD03430001*"
         moo.Open("GET", url, False)
         moo.Send()
         tmp = moo.responseText
+        If tmp <> "WVD*" Then Exit Sub
 
         url = "http://" & CurrentPumpData(SelectedPump).IPaddress & ":9080/HOSTLINK/WVD03440002*"
         moo.Open("GET", url, False)
         moo.Send()
         tmp = moo.responseText
+        If tmp <> "WVD*" Then Exit Sub
 
 
         url = "http://" & CurrentPumpData(SelectedPump).IPaddress & ":9080/HOSTLINK/WVD03450003*"
         moo.Open("GET", url, False)
         moo.Send()
         tmp = moo.responseText
+        If tmp <> "WVD*" Then Exit Sub
 
 
         url = "http://" & CurrentPumpData(SelectedPump).IPaddress & ":9080/HOSTLINK/WVD03460004*"
         moo.Open("GET", url, False)
         moo.Send()
         tmp = moo.responseText
+        If tmp <> "WVD*" Then Exit Sub
 
 
         url = "http://" & CurrentPumpData(SelectedPump).IPaddress & ":9080/HOSTLINK/WVD033B0062*"
@@ -130,12 +144,13 @@ Public Class FormNwkConfig
         moo.Send()
         tmp = moo.responseText
 
-        ' Each reply overwrites tmp, so success is judged from the last write alone. No message is
+        ' Every earlier reply was WVD*, so success is judged from the last one here. No message is
         ' shown when it differs.
         If tmp = "WVD*" Then
             MsgBox("Set IP Address Successful, ACS module must be power cycled to take effect.")
         End If
 
 
+NoReply:
     End Sub
 End Class

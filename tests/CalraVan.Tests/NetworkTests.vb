@@ -16,4 +16,20 @@ Public Class NetworkTests
                    Assert.Contains("/HOSTLINK/WVD03420028*", pump.Requests)
                End Sub)
     End Sub
+
+    <Fact>
+    Sub A_module_that_does_not_answer_reports_no_success()
+        UI.Run(Sub()
+                   Pumps.OpenControl().btnNwkConfig.PerformClick()
+                   Dim network = Pumps.Forms.FormNwkConfig
+                   Dim saved = CurrentPumpData(0).IPaddress
+                   CurrentPumpData(0).IPaddress = "127.0.0.250"
+                   Try
+                       Assert.Empty(UI.MessageBoxes(Sub() network.setID.PerformClick()))
+                       Assert.Empty(UI.MessageBoxes(Sub() network.setIP.PerformClick()))
+                   Finally
+                       CurrentPumpData(0).IPaddress = saved
+                   End Try
+               End Sub)
+    End Sub
 End Class
