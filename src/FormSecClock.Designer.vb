@@ -50,7 +50,7 @@ Partial Class FormSecClock
         '
         Me.NumHour.Font = New System.Drawing.Font("Arial Unicode MS", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.NumHour.Location = New System.Drawing.Point(141, 39)
-        Me.NumHour.Maximum = New Decimal(New Integer() {24, 0, 0, 0})
+        Me.NumHour.Maximum = New Decimal(New Integer() {23, 0, 0, 0})
         Me.NumHour.Minimum = New Decimal(New Integer() {0, 0, 0, 0})
         Me.NumHour.Name = "NumHour"
         Me.NumHour.Size = New System.Drawing.Size(124, 24)
@@ -121,7 +121,7 @@ Partial Class FormSecClock
         '
         Me.NumMinute.Font = New System.Drawing.Font("Arial Unicode MS", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.NumMinute.Location = New System.Drawing.Point(141, 69)
-        Me.NumMinute.Maximum = New Decimal(New Integer() {60, 0, 0, 0})
+        Me.NumMinute.Maximum = New Decimal(New Integer() {59, 0, 0, 0})
         Me.NumMinute.Name = "NumMinute"
         Me.NumMinute.Size = New System.Drawing.Size(124, 24)
         Me.NumMinute.TabIndex = 7
@@ -130,7 +130,7 @@ Partial Class FormSecClock
         '
         Me.NumSecond.Font = New System.Drawing.Font("Arial Unicode MS", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.NumSecond.Location = New System.Drawing.Point(141, 103)
-        Me.NumSecond.Maximum = New Decimal(New Integer() {60, 0, 0, 0})
+        Me.NumSecond.Maximum = New Decimal(New Integer() {59, 0, 0, 0})
         Me.NumSecond.Name = "NumSecond"
         Me.NumSecond.Size = New System.Drawing.Size(124, 24)
         Me.NumSecond.TabIndex = 8

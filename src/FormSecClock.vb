@@ -22,18 +22,17 @@ Public Class FormSecClock
             CurrentPumpData(SelectedPump).Day = ReadData(6)
 
 
-            ' Setting Value outside a control's Minimum..Maximum throws, so the catch skips that
-            ' control and every later one, leaving their earlier values, while CurrentPumpData
-            ' above is already updated.
-            Try
-                NumHour.Value = CDec(ReadData(0))
-                NumMinute.Value = CDec(ReadData(1))
-                NumSecond.Value = CDec(ReadData(2))
-                NumYear.Value = CDec(ReadData(4))
-                NumMonth.Value = CDec(ReadData(5))
-                NumDay.Value = CDec(ReadData(6))
-            Catch ex As Exception
-            End Try
+            ' Setting Value outside a control's Minimum..Maximum throws, so that control alone
+            ' keeps its earlier value and the next one is set, while CurrentPumpData above is
+            ' already updated.
+            On Error Resume Next
+            NumHour.Value = CDec(ReadData(0))
+            NumMinute.Value = CDec(ReadData(1))
+            NumSecond.Value = CDec(ReadData(2))
+            NumYear.Value = CDec(ReadData(4))
+            NumMonth.Value = CDec(ReadData(5))
+            NumDay.Value = CDec(ReadData(6))
+            On Error GoTo 0
 
         End If
 

@@ -134,6 +134,10 @@ Public Class PumpTests
                    config.BtnSecClock.PerformClick()
                    clock = Pumps.Forms.FormSecClock
                    Assert.Equal(2030, clock.NumYear.Value)
+                   ' The hour goes no higher than 23.
+                   clock.NumHour.Value = 23
+                   clock.NumHour.UpButton()
+                   Assert.Equal(23D, clock.NumHour.Value)
                    clock.btnSynClock.PerformClick()
                    Pumps.Poll()
                    Assert.Equal(Date.Now.Year, CurrentPumpData(0).Year)
