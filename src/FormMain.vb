@@ -585,7 +585,7 @@ Public Class FormMain
         'A response is ready
         ReDim RecData(tcpCon(Pump).Available)
         Try
-            Stream(Pump).Read(RecData, 0, tcpCon(Pump).Available) 'read SendDataes from pump into RecData
+            Stream(Pump).Read(RecData, 0, RecData.Length - 1) 'read SendDataes from pump into RecData
         Catch ex As Exception
             CurrentPumpData(Pump).PumpOnline = False
             Exit Function
@@ -682,7 +682,7 @@ Public Class FormMain
 
         ReDim RecData(tcpCon(Pump).Available)
         Try
-            Stream(Pump).Read(RecData, 0, tcpCon(Pump).Available) 'Read SendDataes from pump into RecData
+            Stream(Pump).Read(RecData, 0, RecData.Length - 1) 'Read SendDataes from pump into RecData
         Catch ex As Exception
             CurrentPumpData(Pump).PumpOnline = False
             Exit Function

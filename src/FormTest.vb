@@ -507,6 +507,7 @@ Public Class FormTest
             CRC1711 = CRC1762 Mod 256
             MBmessage(6) = CRC1711
             MBmessage(7) = CRC0908
+            RS485Comm.DiscardInBuffer()
             Try
                 RS485Comm.Write(MBmessage, 0, 8)
             Catch
@@ -516,7 +517,6 @@ Public Class FormTest
             Dim reply As Integer
             Dim AdamInbytes(10) As Byte
 
-            RS485Comm.DiscardInBuffer()
             reply = 0
             ' The wait is counted in loop passes, not time, so how long it lasts depends on the
             ' PC. It runs on the UI thread, so the form does not respond while waiting.
