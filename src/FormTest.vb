@@ -489,9 +489,9 @@ Public Class FormTest
             Dim WriteByte2 As Byte = (StartAddress - 1) Mod 256 ' modulo
             Dim WriteByte3 As Byte = RegCount \ 256
             Dim WriteByte4 As Byte = RegCount Mod 256
-            Dim CRC1762 As UInt16
-            Dim CRC0908 As Byte
-            Dim CRC1711 As Byte
+            Dim CRC As UInt16
+            Dim CRCHigh As Byte
+            Dim CRCLow As Byte
 
             MBmessage(0) = SlaveNum
             MBmessage(1) = FuncCode
@@ -502,11 +502,11 @@ Public Class FormTest
 
             ' The CRC covers bytes 0 to 5 only. The two CRC bytes go in after it, low byte first
             ' as Modbus RTU requires.
-            CRC1762 = CRC16(MBmessage, 6)   ' Calculate CRC
-            CRC0908 = CRC1762 \ 256
-            CRC1711 = CRC1762 Mod 256
-            MBmessage(6) = CRC1711
-            MBmessage(7) = CRC0908
+            CRC = CRC16(MBmessage, 6)   ' Calculate CRC
+            CRCHigh = CRC \ 256
+            CRCLow = CRC Mod 256
+            MBmessage(6) = CRCLow
+            MBmessage(7) = CRCHigh
             RS485Comm.DiscardInBuffer()
             Try
                 RS485Comm.Write(MBmessage, 0, 8)
@@ -556,30 +556,29 @@ ComFailure:
     ''' first Length bytes of Message are covered, so Length must not exceed the array size.
     ''' </summary>
     Function CRC16(ByVal Message() As Byte, ByVal Length As Byte) As UInt16
-        Dim CRC0102 As UInt16
-        Dim CRC0708 As UInt16
-        Dim Flag0306 As Boolean
-        Dim Loop9596 As Byte
-        Dim Loop9899 As Byte
+        Dim CRC As UInt16
+        Dim LowBit As Boolean
+        Dim ByteIndex As Byte
+        Dim BitIndex As Byte
 
-        CRC0102 = &HFFFF
-        For Loop9596 = 0 To Length - 1
+        CRC = &HFFFF
+        For ByteIndex = 0 To Length - 1
             ' Each message byte is XORed into the low byte only. The high byte passes through
             ' unchanged.
-            CRC0102 = (CRC0102 And &HFF00) Or ((CRC0102 And &HFF) Xor Message(Loop9596))
-            For Loop9899 = 1 To 8
+            CRC = (CRC And &HFF00) Or ((CRC And &HFF) Xor Message(ByteIndex))
+            For BitIndex = 1 To 8
                 ' The low bit has to be taken before the shift. It decides whether the polynomial
                 ' is applied after shifting.
-                Flag0306 = CRC0102 And 1
+                LowBit = CRC And 1
                 ' Shift right by one with the top bit forced to zero.
-                CRC0102 = ((CRC0102 And &HFFFE) \ 2) And &H7FFF
+                CRC = ((CRC And &HFFFE) \ 2) And &H7FFF
 
-                If Flag0306 Then
-                    CRC0102 = &HA001 Xor CRC0102
+                If LowBit Then
+                    CRC = &HA001 Xor CRC
                 End If
             Next
         Next
-        CRC16 = CRC0102
+        CRC16 = CRC
     End Function
 
     Private Sub btnConnect_Click(sender As Object, e As EventArgs) Handles btnConnect.Click
