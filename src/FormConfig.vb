@@ -771,7 +771,7 @@ Public Class FormConfig
 
         End If
     End Sub
-    Private Sub TxtPumpName_TextChanged_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TxtPumpName.TextChanged
+    Private Sub TxtPumpName_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TxtPumpName.TextChanged
 
         ' Runs on every keystroke; MaxLength 20 on the box limits typed names.
         CurrentPumpData(SelectedPump).PumpName = TxtPumpName.Text

@@ -1,6 +1,6 @@
 Public Class FormControl
 
-    Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub FormControl_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' 200 ms gives five refreshes per second.
         TimerControl.Interval = 200
         TimerControl.Enabled = True

@@ -7,7 +7,7 @@ Imports System.Net.NetworkInformation
 Imports System.Net.Sockets
 
 Public Class FormMain
-    Private Sub FormSetIP_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+    Private Sub FormMain_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         ' The loop runs to MaxPumps inclusive, so the arrays need MaxPumps+1 entries. Slots that
         ' were never connected throw on Close, and those errors are ignored so every slot is still
         ' tried.
@@ -26,7 +26,7 @@ Public Class FormMain
         Next
     End Sub
 
-    Private Sub FormSetIP_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
+    Private Sub FormMain_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
         ' The config file must be read before the language file, because it sets SelectedLanguage.
         ReadConfigFile()
         Read_Language(SelectedLanguage)
@@ -919,7 +919,7 @@ ReadFailed:
             ReadError = UpdatePumpStructure(PumpBeingPolled) 'access slave for updates
             ' A failed read skips the row update, so the row keeps its last values until failures
             ' take the pump offline.
-            If ReadError = False Then GoTo LIRC 'If read error skip the display update and go to the next pump
+            If ReadError = False Then GoTo NextPump 'If read error skip the display update and go to the next pump
         End If
 
         ' Offline pumps are blanked and their alarm is cleared, so the status cell falls through
@@ -983,7 +983,7 @@ ReadFailed:
             DataGridView1.Rows(PumpBeingPolled).Cells(3).Style.BackColor = Color.DarkGray
         End If
 
-LIRC:   PumpBeingPolled = PumpBeingPolled + 1
+NextPump: PumpBeingPolled = PumpBeingPolled + 1
 
         ' Polling is round robin, one pump per tick. Index MaxPumps is never polled, which matches
         ' the MaxPumps grid rows.

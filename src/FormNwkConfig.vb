@@ -12,17 +12,17 @@ Public Class FormNwkConfig
 
 
     Private Sub setID_Click(sender As Object, e As EventArgs) Handles setID.Click
-        ' If the MSXML2 object can't be created, the older ProgID is tried. If both fail, moo
+        ' If the MSXML2 object can't be created, the older ProgID is tried. If both fail, xmlHttp
         ' stays Nothing and the click ends.
         On Error Resume Next
-        Dim moo As Object
-        moo = CreateObject("MSXML2.XMLHTTP")
+        Dim xmlHttp As Object
+        xmlHttp = CreateObject("MSXML2.XMLHTTP")
         If Err.Number Then
-            moo = CreateObject("MSXML.XMLHTTPRequest")
+            xmlHttp = CreateObject("MSXML.XMLHTTPRequest")
             MsgBox("Error 0 has occured while creating a MSXML.XMLHTTPRequest object")
         End If
         On Error GoTo 0
-        If moo Is Nothing Then
+        If xmlHttp Is Nothing Then
             MsgBox("For some reason I wasn't able to make a MSXML2.XMLHTTP object")
             Exit Sub
         End If
@@ -43,9 +43,9 @@ Public Class FormNwkConfig
         ' The request is synchronous, so the window waits for the module's reply. A module that
         ' does not answer ends the click, as a reply other than IW* does.
         On Error GoTo NoReply
-        moo.Open("GET", url, False)
-        moo.Send()
-        tmp = moo.responseText
+        xmlHttp.Open("GET", url, False)
+        xmlHttp.Send()
+        tmp = xmlHttp.responseText
 
 
         ' No message is shown when the reply differs.
@@ -58,14 +58,14 @@ NoReply:
 
     Private Sub setIP_Click(sender As Object, e As EventArgs) Handles setIP.Click
         On Error Resume Next
-        Dim moo As Object
-        moo = CreateObject("MSXML2.XMLHTTP")
+        Dim xmlHttp As Object
+        xmlHttp = CreateObject("MSXML2.XMLHTTP")
         If Err.Number Then
-            moo = CreateObject("MSXML.XMLHTTPRequest")
+            xmlHttp = CreateObject("MSXML.XMLHTTPRequest")
             MsgBox("Error 0 has occured while creating a MSXML.XMLHTTPRequest object")
         End If
         On Error GoTo 0
-        If moo Is Nothing Then
+        If xmlHttp Is Nothing Then
             MsgBox("For some reason I wasn't able to make a MSXML2.XMLHTTP object")
             Exit Sub
         End If
@@ -88,61 +88,61 @@ NoReply:
         ' A module that does not answer, or a reply other than WVD*, ends the click before the
         ' next write.
         On Error GoTo NoReply
-        moo.Open("GET", url, False)
-        moo.Send()
-        tmp = moo.responseText
+        xmlHttp.Open("GET", url, False)
+        xmlHttp.Send()
+        tmp = xmlHttp.responseText
         If tmp <> "WVD*" Then Exit Sub
 
         url = "http://" & CurrentPumpData(SelectedPump).IPaddress & ":9080/HOSTLINK/WVD034000A8*"
-        moo.Open("GET", url, False)
-        moo.Send()
-        tmp = moo.responseText
+        xmlHttp.Open("GET", url, False)
+        xmlHttp.Send()
+        tmp = xmlHttp.responseText
         If tmp <> "WVD*" Then Exit Sub
 
         url = "http://" & CurrentPumpData(SelectedPump).IPaddress & ":9080/HOSTLINK/WVD03410001*"
-        moo.Open("GET", url, False)
-        moo.Send()
-        tmp = moo.responseText
+        xmlHttp.Open("GET", url, False)
+        xmlHttp.Send()
+        tmp = xmlHttp.responseText
         If tmp <> "WVD*" Then Exit Sub
 
 
         url = "http://" & CurrentPumpData(SelectedPump).IPaddress & ":9080/HOSTLINK/WVD0342" + idstr + "*"
-        moo.Open("GET", url, False)
-        moo.Send()
-        tmp = moo.responseText
+        xmlHttp.Open("GET", url, False)
+        xmlHttp.Send()
+        tmp = xmlHttp.responseText
         If tmp <> "WVD*" Then Exit Sub
 
         url = "http://" & CurrentPumpData(SelectedPump).IPaddress & ":9080/HOSTLINK/WVD03430001*"
-        moo.Open("GET", url, False)
-        moo.Send()
-        tmp = moo.responseText
+        xmlHttp.Open("GET", url, False)
+        xmlHttp.Send()
+        tmp = xmlHttp.responseText
         If tmp <> "WVD*" Then Exit Sub
 
         url = "http://" & CurrentPumpData(SelectedPump).IPaddress & ":9080/HOSTLINK/WVD03440002*"
-        moo.Open("GET", url, False)
-        moo.Send()
-        tmp = moo.responseText
+        xmlHttp.Open("GET", url, False)
+        xmlHttp.Send()
+        tmp = xmlHttp.responseText
         If tmp <> "WVD*" Then Exit Sub
 
 
         url = "http://" & CurrentPumpData(SelectedPump).IPaddress & ":9080/HOSTLINK/WVD03450003*"
-        moo.Open("GET", url, False)
-        moo.Send()
-        tmp = moo.responseText
+        xmlHttp.Open("GET", url, False)
+        xmlHttp.Send()
+        tmp = xmlHttp.responseText
         If tmp <> "WVD*" Then Exit Sub
 
 
         url = "http://" & CurrentPumpData(SelectedPump).IPaddress & ":9080/HOSTLINK/WVD03460004*"
-        moo.Open("GET", url, False)
-        moo.Send()
-        tmp = moo.responseText
+        xmlHttp.Open("GET", url, False)
+        xmlHttp.Send()
+        tmp = xmlHttp.responseText
         If tmp <> "WVD*" Then Exit Sub
 
 
         url = "http://" & CurrentPumpData(SelectedPump).IPaddress & ":9080/HOSTLINK/WVD033B0062*"
-        moo.Open("GET", url, False)
-        moo.Send()
-        tmp = moo.responseText
+        xmlHttp.Open("GET", url, False)
+        xmlHttp.Send()
+        tmp = xmlHttp.responseText
 
         ' Every earlier reply was WVD*, so success is judged from the last one here. No message is
         ' shown when it differs.

@@ -71,16 +71,16 @@ Public Class FormSecClock
     Private Sub btnSynClock_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSynClock.Click
         Dim Temp As Short
 
-        strDateTime = Now()
+        PCDateTime = Now()
 
         ' The PC's local time goes into the controls first, so the writes below send what is
         ' shown.
-        NumHour.Value = CDec(strDateTime.Hour)
-        NumMinute.Value = CDec(strDateTime.Minute)
-        NumSecond.Value = CDec(strDateTime.Second)
-        NumYear.Value = CDec(strDateTime.Year)
-        NumMonth.Value = CDec(strDateTime.Month)
-        NumDay.Value = CDec(strDateTime.Day)
+        NumHour.Value = CDec(PCDateTime.Hour)
+        NumMinute.Value = CDec(PCDateTime.Minute)
+        NumSecond.Value = CDec(PCDateTime.Second)
+        NumYear.Value = CDec(PCDateTime.Year)
+        NumMonth.Value = CDec(PCDateTime.Month)
+        NumDay.Value = CDec(PCDateTime.Day)
 
         Temp = Convert.ToInt16(NumHour.Value)
         FormMain.MbusWriteWord2(SelectedPump, 1831, Temp)

@@ -597,15 +597,15 @@ ComFailure:
 
         ' All six fields come from one Now snapshot, so they cannot straddle a minute or day
         ' change.
-        strDateTime = Now              'Get The Current Date and Time      Changed from "My.Computer.Clock.LocalTime" because Windows 7 returns 10:30.00 AFM as 22:30
+        PCDateTime = Now              'Get The Current Date and Time      Changed from "My.Computer.Clock.LocalTime" because Windows 7 returns 10:30.00 AFM as 22:30
         ' **************************************************************************************************
         ' **************************************************************************************************
-        varCALLHOUR = strDateTime.Hour
-        varCALLMIN = strDateTime.Minute
-        varCALLSEC = strDateTime.Second
-        varCALLYEAR = strDateTime.Year
-        varCALLMON = strDateTime.Month
-        varCALLDay = strDateTime.Day
+        varCALLHOUR = PCDateTime.Hour
+        varCALLMIN = PCDateTime.Minute
+        varCALLSEC = PCDateTime.Second
+        varCALLYEAR = PCDateTime.Year
+        varCALLMON = PCDateTime.Month
+        varCALLDay = PCDateTime.Day
 
         varMbusWRITE = varCALLHOUR                                                      ' Set PLC Date/Time HOUR to Call HOUR
         FormMain.MbusWriteWord2(SelectedPump, 1831, (varMbusWRITE))

@@ -16,7 +16,7 @@ Module Module1
 
     Public strCurPath As String
     Public strIPSavePath As String
-    Public strDateTime As Date
+    Public PCDateTime As Date
 
     ' One entry, connection and stream for each pump 0 to MaxPumps.
     Public CurrentPumpData(MaxPumps) As PumpData
