@@ -35,7 +35,7 @@ Public Class FormConfig
         Dim TempMaxSpeed As Integer
 
         'Read Language from XML
-        lblVbSwRev.Text = ("1.01.010").ToString
+        lblVbSwRev.Text = "1.01.010"
 
         lblModel.Text = strTxt.Modellab
         lblUnits.Text = strTxt.Unitslab
@@ -91,7 +91,7 @@ Public Class FormConfig
         lblSWRev.Text = strTxt.ACSswRevlbl
         lblVbSwRevtxt.Text = strTxt.VB_Sw_Rev
         lblLanguage.Text = strTxt.Language
-        lblVbSwRev.Text = ("1.01.010")
+        lblVbSwRev.Text = "1.01.010"
 
 
         BtnBatchReset.Text = strTxt.RstBatchbtn

@@ -28,19 +28,19 @@ Public Class FormControl
 
         '  Main Live Data Text Boxes
 
-        LabelCPM.Text = CurrentPumpData(SelectedPump).CPM / CDbl(100.ToString)
+        LabelCPM.Text = CurrentPumpData(SelectedPump).CPM / 100
         ' Flow, like CPM above, arrives scaled by 100: raw 1550 shows 15.5.
-        LabelFlowRate.Text = CurrentPumpData(SelectedPump).FlowRate / CDbl(100.ToString)
+        LabelFlowRate.Text = CurrentPumpData(SelectedPump).FlowRate / 100
         ' Convert Pressure raw value to either BAR or PSI depending on config selection
         If CurrentPumpData(SelectedPump).Unitsnum = 0 Then
             ' In US units (Unitsnum 0) pressure is truncated to whole units, otherwise one decimal
             ' is kept: raw 1237 shows 123 PSI or 123.7 BAR.
             lblPress.Text = Int(CurrentPumpData(SelectedPump).Pressure / 10).ToString
         Else
-            lblPress.Text = CurrentPumpData(SelectedPump).Pressure / CDbl(10.ToString)
+            lblPress.Text = CurrentPumpData(SelectedPump).Pressure / 10
         End If
         ' Drive command is in tenths of Hz: raw 456 shows 45.6.
-        lblCMDhz.Text = CurrentPumpData(SelectedPump).DriveCommand / CDbl(10.ToString)
+        lblCMDhz.Text = CurrentPumpData(SelectedPump).DriveCommand / 10
         LabelFaultDisp.Text = CurrentPumpData(SelectedPump).CurrentAlarmTxt
         If CurrentPumpData(SelectedPump).CurrentAlarm <> 0 Then
             ' Alarm codes 5, 6 and 9 show yellow, any other nonzero code red, and 0 green.

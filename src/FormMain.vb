@@ -721,7 +721,7 @@ Public Class FormMain
         ' 123456.
         CurrentPumpData(PumpNum).GrandTotal = 10000 * wrdRcvBuf(3) + (wrdRcvBuf(2)) 'GT
         CurrentPumpData(PumpNum).BatchTotal = 10000 * wrdRcvBuf(5) + wrdRcvBuf(4) 'BT
-        CurrentPumpData(PumpNum).Pressure = CInt(wrdRcvBuf(6).ToString) 'Pressure
+        CurrentPumpData(PumpNum).Pressure = wrdRcvBuf(6) 'Pressure
         CurrentPumpData(PumpNum).SoftwareRev = wrdRcvBuf(7) 'Software Rev
         CurrentPumpData(PumpNum).CurrentEvent = wrdRcvBuf(8) 'Current Event
 

@@ -26,12 +26,12 @@ Public Class FormSecClock
             ' keeps its earlier value and the next one is set, while CurrentPumpData above is
             ' already updated.
             On Error Resume Next
-            NumHour.Value = CDec(ReadData(0))
-            NumMinute.Value = CDec(ReadData(1))
-            NumSecond.Value = CDec(ReadData(2))
-            NumYear.Value = CDec(ReadData(4))
-            NumMonth.Value = CDec(ReadData(5))
-            NumDay.Value = CDec(ReadData(6))
+            NumHour.Value = ReadData(0)
+            NumMinute.Value = ReadData(1)
+            NumSecond.Value = ReadData(2)
+            NumYear.Value = ReadData(4)
+            NumMonth.Value = ReadData(5)
+            NumDay.Value = ReadData(6)
             On Error GoTo 0
 
         End If
@@ -75,12 +75,12 @@ Public Class FormSecClock
 
         ' The PC's local time goes into the controls first, so the writes below send what is
         ' shown.
-        NumHour.Value = CDec(PCDateTime.Hour)
-        NumMinute.Value = CDec(PCDateTime.Minute)
-        NumSecond.Value = CDec(PCDateTime.Second)
-        NumYear.Value = CDec(PCDateTime.Year)
-        NumMonth.Value = CDec(PCDateTime.Month)
-        NumDay.Value = CDec(PCDateTime.Day)
+        NumHour.Value = PCDateTime.Hour
+        NumMinute.Value = PCDateTime.Minute
+        NumSecond.Value = PCDateTime.Second
+        NumYear.Value = PCDateTime.Year
+        NumMonth.Value = PCDateTime.Month
+        NumDay.Value = PCDateTime.Day
 
         Temp = Convert.ToInt16(NumHour.Value)
         FormMain.MbusWriteWord2(SelectedPump, 1831, Temp)
