@@ -1,8 +1,6 @@
 Public Class FormAlarms
 
     Public Sub FormAlarms_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        Dim j As Integer = 0
-
         DataGridAlarm.Rows.Add(50)  'add  new lines
         ' Replaces the 500 ms set in the designer.
         Timer1.Interval = 90

@@ -46,8 +46,6 @@ Public Class FormMain
     End Sub
 
     Sub Read_Language(ByVal Lang As Integer)
-        Dim CellCount As Integer = 0
-        Dim cnt As Integer = 0
         Dim cnt1 As Integer
 
         Dim strRow(200) As String
@@ -81,12 +79,8 @@ Public Class FormMain
                     ' Every row must have a field in column Lang, or GetValue throws, and that is
                     ' not caught here.
                     currentRow = MyReader.ReadFields()
-                    'Loop through each field in the current row
                     strRow(cnt1) = currentRow.GetValue(Lang)
                     cnt1 = cnt1 + 1
-                    Dim currentField As String
-                    For Each currentField In currentRow
-                    Next
                 Catch ex As Microsoft.VisualBasic.FileIO.MalformedLineException
                     ' A skipped line does not advance cnt1, so every later label shifts up one
                     ' row.
@@ -265,10 +259,6 @@ Public Class FormMain
     End Sub
 
     Private Sub check_for_IPlist()
-        Dim msgtxt As String
-        Dim strDrive As String
-        Dim strFile As String
-
         strCurPath = System.IO.Path.GetDirectoryName(System.Reflection.Assembly.GetExecutingAssembly().Location)
         strIPSavePath = strCurPath & "\EFlow.txt"
 
@@ -311,8 +301,6 @@ Public Class FormMain
     End Sub
 
     Private Sub Read_pump_names()
-        Dim Line1 As String
-        Dim Line2 As String
         Dim cnt As Integer = 0
 
         FileOpen(1, strIPSavePath, OpenMode.Input)
@@ -329,9 +317,6 @@ Public Class FormMain
     End Sub
 
     Public Sub Write_pump_names()
-        Dim Line1 As String
-        Dim Line2 As String
-
         FileOpen(1, strIPSavePath, OpenMode.Output)
 
         ' This rewrites the whole file with all MaxPumps+1 entries.
@@ -356,7 +341,6 @@ Public Class FormMain
 
     Public Sub RefreshIP()
 
-        Dim Rtn As Boolean
         Dim i As Integer
         Dim L As Integer
         Dim j As Short
@@ -430,8 +414,6 @@ Public Class FormMain
 
     Public Sub RefreshIPsingle(ByVal PumpNum As Integer) 'refresh just one pump by reconnecting
 
-        Dim Rtn As Boolean
-        Dim i As Integer
         Dim L As Integer
         Dim j As Short
         Dim ping As System.Net.NetworkInformation.Ping
@@ -524,10 +506,8 @@ Public Class FormMain
     Public Function ModbusRead2(ByVal Pump As Integer, ByVal TransID As UInt16, ByVal Address As UInt16, ByVal NumWords As UInt16, ByVal Words() As Integer) As Boolean
 
 
-        Dim i As Short
         Dim RecData() As Byte 'This is the received array of raw data received from the pump
         Dim Timeout As Object
-        Dim Read_address As Integer
 
         ModbusRead2 = False
 
@@ -624,8 +604,6 @@ Public Class FormMain
     Public Function MbusWriteWord2(ByVal Pump As Integer, ByVal Address As UInt16, ByVal Word As Integer) As Boolean
 
         Dim RecData() As Byte
-        Dim DebugInt As Integer
-        Dim Temp As Integer
         Dim TransID As UInt16 = 77 'This is arbitrary. The expected Response TransID matches this if Address is too large
         Dim SendData(11) As Byte 'This is the written SendDataes
         Dim TheTransID As UInt16
@@ -689,10 +667,6 @@ Public Class FormMain
         End Try
 
 
-        Dim CurrentAlarm As UInt16
-        Dim bytecnt As Short = 0
-        Dim databytes As Short = 9
-
         'Check for validity of response
         TheTransID = 256 * RecData(0) + RecData(1)
 
@@ -708,8 +682,6 @@ Public Class FormMain
     End Function
 
     Public Function UpdatePumpStructure(ByVal PumpNum As Integer) As Boolean
-        Dim tmp As Integer
-
         UpdatePumpStructure = False
 
         ' Each of the three reads uses its own transaction id, so a late reply to one request

@@ -39,26 +39,17 @@ Public Class FormSecClock
     End Sub
 
     Private Sub BtnSetClock_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnSetClock.Click
-        Dim Temp As Short
+        FormMain.MbusWriteWord2(SelectedPump, 1831, NumHour.Value)
 
-        ' The control ranges, with year at most 2050, keep every value within Short.
-        Temp = Convert.ToInt16(NumHour.Value)
-        FormMain.MbusWriteWord2(SelectedPump, 1831, Temp)
+        FormMain.MbusWriteWord2(SelectedPump, 1832, NumMinute.Value)
 
-        Temp = Convert.ToInt16(NumMinute.Value)
-        FormMain.MbusWriteWord2(SelectedPump, 1832, Temp)
+        FormMain.MbusWriteWord2(SelectedPump, 1833, NumSecond.Value)
 
-        Temp = Convert.ToInt16(NumSecond.Value)
-        FormMain.MbusWriteWord2(SelectedPump, 1833, Temp)
+        FormMain.MbusWriteWord2(SelectedPump, 1834, NumYear.Value)
 
-        Temp = Convert.ToInt16(NumYear.Value)
-        FormMain.MbusWriteWord2(SelectedPump, 1834, Temp)
+        FormMain.MbusWriteWord2(SelectedPump, 1835, NumMonth.Value)
 
-        Temp = Convert.ToInt16(NumMonth.Value)
-        FormMain.MbusWriteWord2(SelectedPump, 1835, Temp)
-
-        Temp = Convert.ToInt16(NumDay.Value)
-        FormMain.MbusWriteWord2(SelectedPump, 1836, Temp)
+        FormMain.MbusWriteWord2(SelectedPump, 1836, NumDay.Value)
 
         ' Kept after the six field writes to 1831 to 1836.
         FormMain.MbusWriteWord2(SelectedPump, 1826, 1)
@@ -69,8 +60,6 @@ Public Class FormSecClock
     End Sub
 
     Private Sub btnSynClock_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSynClock.Click
-        Dim Temp As Short
-
         PCDateTime = Now()
 
         ' The PC's local time goes into the controls first, so the writes below send what is
@@ -82,23 +71,17 @@ Public Class FormSecClock
         NumMonth.Value = PCDateTime.Month
         NumDay.Value = PCDateTime.Day
 
-        Temp = Convert.ToInt16(NumHour.Value)
-        FormMain.MbusWriteWord2(SelectedPump, 1831, Temp)
+        FormMain.MbusWriteWord2(SelectedPump, 1831, NumHour.Value)
 
-        Temp = Convert.ToInt16(NumMinute.Value)
-        FormMain.MbusWriteWord2(SelectedPump, 1832, Temp)
+        FormMain.MbusWriteWord2(SelectedPump, 1832, NumMinute.Value)
 
-        Temp = Convert.ToInt16(NumSecond.Value)
-        FormMain.MbusWriteWord2(SelectedPump, 1833, Temp)
+        FormMain.MbusWriteWord2(SelectedPump, 1833, NumSecond.Value)
 
-        Temp = Convert.ToInt16(NumYear.Value)
-        FormMain.MbusWriteWord2(SelectedPump, 1834, Temp)
+        FormMain.MbusWriteWord2(SelectedPump, 1834, NumYear.Value)
 
-        Temp = Convert.ToInt16(NumMonth.Value)
-        FormMain.MbusWriteWord2(SelectedPump, 1835, Temp)
+        FormMain.MbusWriteWord2(SelectedPump, 1835, NumMonth.Value)
 
-        Temp = Convert.ToInt16(NumDay.Value)
-        FormMain.MbusWriteWord2(SelectedPump, 1836, Temp)
+        FormMain.MbusWriteWord2(SelectedPump, 1836, NumDay.Value)
 
         FormMain.MbusWriteWord2(SelectedPump, 1826, 1)
 

@@ -587,43 +587,23 @@ ComFailure:
 
     Private Sub BtnSecClock_Click(sender As Object, e As EventArgs) Handles BtnSecClock.Click
 
-        Dim varCALLHOUR As Short
-        Dim varCALLMIN As Short
-        Dim varCALLSEC As Short
-        Dim varCALLYEAR As Short
-        Dim varCALLMON As Short
-        Dim varCALLDay As Short
-        Dim varMbusWRITE As Short
-
         ' All six fields come from one Now snapshot, so they cannot straddle a minute or day
         ' change.
         PCDateTime = Now              'Get The Current Date and Time      Changed from "My.Computer.Clock.LocalTime" because Windows 7 returns 10:30.00 AFM as 22:30
         ' **************************************************************************************************
         ' **************************************************************************************************
-        varCALLHOUR = PCDateTime.Hour
-        varCALLMIN = PCDateTime.Minute
-        varCALLSEC = PCDateTime.Second
-        varCALLYEAR = PCDateTime.Year
-        varCALLMON = PCDateTime.Month
-        varCALLDay = PCDateTime.Day
 
-        varMbusWRITE = varCALLHOUR                                                      ' Set PLC Date/Time HOUR to Call HOUR
-        FormMain.MbusWriteWord2(SelectedPump, 1831, (varMbusWRITE))
+        FormMain.MbusWriteWord2(SelectedPump, 1831, PCDateTime.Hour)  ' Set PLC Date/Time HOUR
 
-        varMbusWRITE = varCALLMIN                                                       ' Set PLC Date/Time MINUTES to Call MIN
-        FormMain.MbusWriteWord2(SelectedPump, 1832, (varMbusWRITE))
+        FormMain.MbusWriteWord2(SelectedPump, 1832, PCDateTime.Minute)  ' Set PLC Date/Time MINUTES
 
-        varMbusWRITE = varCALLSEC                                                       ' Set PLC Date/Time SECONDS to Call SEC
-        FormMain.MbusWriteWord2(SelectedPump, 1833, (varMbusWRITE))
+        FormMain.MbusWriteWord2(SelectedPump, 1833, PCDateTime.Second)  ' Set PLC Date/Time SECONDS
 
-        varMbusWRITE = varCALLYEAR                                                      ' Set PLC Date/Time YEAR to Call YEAR
-        FormMain.MbusWriteWord2(SelectedPump, 1834, (varMbusWRITE))
+        FormMain.MbusWriteWord2(SelectedPump, 1834, PCDateTime.Year)  ' Set PLC Date/Time YEAR
 
-        varMbusWRITE = varCALLMON                                                       ' Set PLC Date/Time MONTH to Call MONTH
-        FormMain.MbusWriteWord2(SelectedPump, 1835, (varMbusWRITE))
+        FormMain.MbusWriteWord2(SelectedPump, 1835, PCDateTime.Month)  ' Set PLC Date/Time MONTH
 
-        varMbusWRITE = varCALLDay                                                       ' Set PLC Date/Time DAY to Call DAY
-        FormMain.MbusWriteWord2(SelectedPump, 1836, (varMbusWRITE))
+        FormMain.MbusWriteWord2(SelectedPump, 1836, PCDateTime.Day)  ' Set PLC Date/Time DAY
 
         ' Written last so all six fields are already in place when the instruction code arrives.
         ' This uses register 1826, not the test command register 1827.
