@@ -35,8 +35,6 @@ Public Class FormConfig
         Dim TempMaxSpeed As Integer
 
         'Read Language from XML
-        lblVbSwRev.Text = "1.01.010"
-
         lblModel.Text = strTxt.Modellab
         lblUnits.Text = strTxt.Unitslab
         lblControlMode.Text = strTxt.CtrlModelab
